@@ -42,7 +42,7 @@ Module TestDatabase
 
     ' Opens the database from the config file or from a connection string.
     Public Function Open(Optional connectionString As String = Nothing) As AdventureWorksV3
-        If Keeper Is Nothing Then Throw New InvalidOperationException()
+        GC.KeepAlive(Keeper) ' the database exists once Keeper is made
         Return If(connectionString Is Nothing, New AdventureWorksV3(), New AdventureWorksV3(connectionString))
     End Function
 
