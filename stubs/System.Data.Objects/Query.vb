@@ -29,10 +29,11 @@ Namespace System.Data.Objects
                         parameter.Value = p.Value
                         command.Parameters.Add(parameter)
                     Next
+                    Dim fields = DataObject.ScalarFields(GetType(T)).ToArray()
                     Using reader = command.ExecuteReader()
                         While reader.Read()
                             Dim entity As New T()
-                            For Each field In DataObject.ScalarFields(GetType(T))
+                            For Each field In fields
                                 Dim value = reader(field.Name)
                                 Dim type = If(Nullable.GetUnderlyingType(field.PropertyType), field.PropertyType)
                                 field.SetValue(entity, If(IsDBNull(value), Nothing, Convert.ChangeType(value, type, CultureInfo.InvariantCulture)))
