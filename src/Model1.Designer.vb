@@ -590,14 +590,14 @@ Public Class FK_SalesOrder_SalesPerson
         If (salesOrder Is Nothing) Then
             Throw New ArgumentNullException("salesOrder")
         End If
-        Return CType(salesOrder.Relationships.GetRelatedRef(Of AdventureWorksV3Model.SalesPerson)(FK_SalesOrder_SalesPerson.SalesPersonToSalesOrder.Reverse), Global.System.Data.Objects.EntityRef(Of AdventureWorksV3Model.SalesPerson))
+        Return salesOrder.Relationships.GetRelatedRef(Of AdventureWorksV3Model.SalesPerson)(FK_SalesOrder_SalesPerson.SalesPersonToSalesOrder.Reverse)
     End Function
 
     Public Shared Function GetSalesOrderEntities(ByVal salesPerson As SalesPerson) As Global.System.Data.Objects.EntityCollection(Of AdventureWorksV3Model.SalesOrder)
         If (salesPerson Is Nothing) Then
             Throw New ArgumentNullException("salesPerson")
         End If
-        Return CType(salesPerson.Relationships.GetRelatedCollection(Of AdventureWorksV3Model.SalesOrder)(FK_SalesOrder_SalesPerson.SalesPersonToSalesOrder), Global.System.Data.Objects.EntityCollection(Of AdventureWorksV3Model.SalesOrder))
+        Return salesPerson.Relationships.GetRelatedCollection(Of AdventureWorksV3Model.SalesOrder)(FK_SalesOrder_SalesPerson.SalesPersonToSalesOrder)
     End Function
 End Class
 
